@@ -30,6 +30,7 @@ Friend Module Module_Utils
         With Form_Main
             If Values.TryGetValue("Left", v) Then .Left = CInt(Val(v))
             If Values.TryGetValue("Top", v) Then .Top = CInt(Val(v))
+            If Values.TryGetValue("Width", v) Then .Width = CInt(Val(v))
             If Values.TryGetValue("PropsVisible", v) Then .PropsVisible = CBool(v)
             If Values.TryGetValue(.txt_MoneyName.Name, v) Then .txt_MoneyName.Text = v
             For Each Box As MyTextBox In NumericBoxes()
@@ -46,6 +47,7 @@ Friend Module Module_Utils
         With Form_Main
             Lines.Add("Left=" & .Left.ToString)
             Lines.Add("Top=" & .Top.ToString)
+            Lines.Add("Width=" & .Width.ToString)
             Lines.Add("PropsVisible=" & .PropsVisible.ToString)
             Lines.Add(.txt_MoneyName.Name & "=" & .txt_MoneyName.Text)
             For Each Box As MyTextBox In NumericBoxes()

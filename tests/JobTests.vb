@@ -169,6 +169,12 @@ Public Class JobTests
         Assert.True(F.chk_ArduinoInputs.Checked)
         Assert.Equal("Close properties", F.btn_OpenProps.Text)
         Assert.Equal(123, F.Left)
+        F.btn_OpenProps.PerformClick()
+        Dim NarrowLeft As Integer = Screen.FromControl(F).WorkingArea.Right - F.Width
+        F.Left = NarrowLeft
+        F.Close()
+        Start()
+        Assert.Equal(NarrowLeft, F.Left)
     End Sub
 
     <Fact>
