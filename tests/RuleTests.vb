@@ -62,6 +62,7 @@ Public Class RuleTests
         Dim Hal As String = Path.Combine(Folder, "PribevelHAL.exe")
         File.Move(Hal, Hal & ".away")
         Try
+            SetSlots(1, 822.5, 2, 1000)
             Start()
             Dim Message As Form = Nothing
             Using Closer As New Timer With {.Interval = 300}
@@ -76,7 +77,6 @@ Public Class RuleTests
             Assert.NotNull(Message)
             Assert.Same(F, Message.Owner)
             Assert.Null(PribevelHALProcess)
-            SetSlots(1, 822.5, 2, 1000)
             Pump(300)
             Assert.Equal("230.3", F.txt_Voltage.Text)
         Finally
