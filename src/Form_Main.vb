@@ -298,10 +298,12 @@ Public Class Form_Main
             ' and current inputs. It is smoothed at speed 20, while voltage and current use 10.
             SmoothValue_Pow_Adaptive(SmoothedPower, RawInputPower * VoltageCoeff * CurrentCoeff, 20)
             ' Power and apparent power are smoothed at different speeds, so their ratio can
-            ' briefly pass ±1. The next two lines keep it within -1..+1.
+            ' briefly pass ±1. The next two lines keep it within -1..+1, and with no apparent and no
+            ' real power, 0 / 0 gives no number and the power factor is 0.
             PowerFactor = SmoothedPower / ApparentPower
             If PowerFactor > 1 Then PowerFactor = 1
             If PowerFactor < -1 Then PowerFactor = -1
+            If Single.IsNaN(PowerFactor) Then PowerFactor = 0
 
         Else
             ' Without a real-power input, the power shown and the cost are both based on apparent

@@ -17,6 +17,11 @@ Public Class RuleTests
         Assert.Equal("1.000", F.txt_PowerFactor.Text)
         Assert.Equal(1, Pribevel.Slots.ReadSlot(7), 3)
 
+        SetSlots(2, 0, 3, 0)
+        Pump(200)
+        Assert.Equal("0.000", F.txt_PowerFactor.Text)
+        Assert.Equal(0, Pribevel.Slots.ReadSlot(7))
+
         F.txt_SlotVoltageInput.Text = "0"
         Pump(200)
         Assert.Equal(90, Pribevel.Slots.ReadSlot(0), 3)
