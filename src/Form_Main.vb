@@ -137,7 +137,7 @@ Public Class Form_Main
             txt_SlotPowerInput.Enabled = True
 
         Else
-            SetMeterIForMasterInputsAC()
+            SetMeterForMasterInputsAC()
 
             lbl_SlotArduinoCommands.Enabled = False
             txt_SlotArduinoCommands.Enabled = False

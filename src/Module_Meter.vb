@@ -21,7 +21,7 @@ Friend Module Module_Meter
         AccurateTimer1.Start()
     End Sub
 
-    Friend Sub SetMeterIForMasterInputsAC()
+    Friend Sub SetMeterForMasterInputsAC()
         UseArduinoInputs = False
         AccurateTimer1.Start()
     End Sub
