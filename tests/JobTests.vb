@@ -5,7 +5,7 @@ Public Class JobTests
     Inherits FormTest
 
     <Fact>
-    Public Sub Job01_StartShowsTitleSettingsAndKeepsTheWindowOnScreen()
+    Public Sub StartShowsTitleSettingsAndKeepsTheWindowOnScreen()
         File.WriteAllLines(Path.Combine(Folder, "PowerMeter.ini"), {"Left=5000", "Top=40", "txt_MoneyName=Dollar", "txt_VoltageCoeff=300"})
         Start()
         Assert.Equal("Pribevel PowerMeter - V1.0", F.Text)
@@ -16,7 +16,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_LiveMeterShowsVoltsAmperesWattsAndMoney()
+    Public Sub LiveMeterShowsVoltsAmperesWattsAndMoney()
         SetSlots(1, 822.5, 2, 1000)
         Start()
         Pump(500)
@@ -31,7 +31,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_InputSlotZeroMakesTheCoefficientAFixedValue()
+    Public Sub InputSlotZeroMakesTheCoefficientAFixedValue()
         Start()
         F.txt_SlotVoltageInput.Text = "0"
         F.txt_SlotCurrentInput.Text = "0"
@@ -43,7 +43,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_ArduinoInputsSendThePhaseAndShowThePowerFactor()
+    Public Sub ArduinoInputsSendThePhaseAndShowThePowerFactor()
         SetSlots(0, 0, 1, 822.5, 2, 1000, 3, 0.41125)
         Start()
         F.chk_ArduinoInputs.Checked = True
@@ -59,7 +59,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_ResultsAreWrittenToTheOutputSlots()
+    Public Sub ResultsAreWrittenToTheOutputSlots()
         SetSlots(1, 822.5, 2, 1000, 4, -1, 5, -1, 6, -1)
         Start()
         Pump(300)
@@ -73,7 +73,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_ResetStartsTheMoneyTotalAndTimeAgain()
+    Public Sub ResetStartsTheMoneyTotalAndTimeAgain()
         SetSlots(1, 822.5, 2, 1000)
         Start()
         F.txt_MoneyPerKWh.Text = "1000"
@@ -87,7 +87,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_PropertiesButtonWidensAndNarrowsTheWindow()
+    Public Sub PropertiesButtonWidensAndNarrowsTheWindow()
         Start()
         Dim Narrow As Integer = F.Width
         F.btn_OpenProps.PerformClick()
@@ -100,7 +100,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_MoneyNameFollowsTheTypedName()
+    Public Sub MoneyNameFollowsTheTypedName()
         Start()
         F.txt_MoneyName.Text = "Dollar"
         Assert.Equal("Dollar per hour", F.lbl_MoneyPerHour.Text)
@@ -109,7 +109,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_NumericBoxesTakeTypingArrowsAndWheelWithinLimits()
+    Public Sub NumericBoxesTakeTypingArrowsAndWheelWithinLimits()
         SetSlots(1, 822.5, 2, 1000)
         Start()
         F.btn_OpenProps.PerformClick()
@@ -129,7 +129,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_StartHALRunsTheHALOfTheModeAndEndsIt()
+    Public Sub StartHALRunsTheHALOfTheModeAndEndsIt()
         File.WriteAllLines(Path.Combine(Folder, "PribevelHAL.txt"), {"1=822.5", "2=1000"})
         File.WriteAllLines(Path.Combine(Folder, "ArduinoHAL.txt"), {"1=400", "2=500"})
         SetSlots(1, 0, 2, 0)
@@ -153,7 +153,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_SettingsAreSavedAndLoadedAtTheNextStart()
+    Public Sub SettingsAreSavedAndLoadedAtTheNextStart()
         Start()
         Assert.Equal("280", F.txt_VoltageCoeff.Text)
         F.txt_VoltageCoeff.Text = "300"
@@ -178,7 +178,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_WindowMovedPastTheEdgeComesBack()
+    Public Sub WindowMovedPastTheEdgeComesBack()
         Start()
         Dim Area As Rectangle = Screen.FromControl(F).WorkingArea
         F.Location = New Point(Area.Right + 100, Area.Bottom + 100)
